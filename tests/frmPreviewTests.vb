@@ -1,5 +1,3 @@
-Imports SprocBuilder
-
 ' Each test shows the dialog modally, as a caller does, and presses its buttons from the dialog's message loop.
 Public Class frmPreviewTests
     Private Const Script As String = "CREATE PROCEDURE dbo.GetOrders" & vbCrLf & "AS SELECT * FROM Orders"
