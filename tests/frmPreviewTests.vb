@@ -28,7 +28,7 @@ Public Class frmPreviewTests
     Public Sub Copy_PutsTheScriptOnTheClipboardShowsABoxAndCloses()
         Dim dialog As New frmPreview
         Dim boxesClosed As Integer = 0
-        ' MessageBox.Show blocks the Copy handler: a second timer closes the information box.
+        ' MessageBox.Show blocks the Copy handler: a timer closes the information box.
         Dim boxCloser As New Timer With {.Interval = 200}
         AddHandler boxCloser.Tick, Sub()
                                        For Each box As Form In Application.OpenForms
