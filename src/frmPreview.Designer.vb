@@ -21,11 +21,11 @@ Partial Class frmPreview
     'Do not modify it using the code editor.
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents btnCopy As System.Windows.Forms.Button
-    Friend WithEvents rtPreview As System.Windows.Forms.TextBox
+    Friend WithEvents txtPreview As System.Windows.Forms.TextBox
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.btnCopy = New System.Windows.Forms.Button
         Me.btnCancel = New System.Windows.Forms.Button
-        Me.rtPreview = New System.Windows.Forms.TextBox
+        Me.txtPreview = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
         'btnCopy
@@ -49,18 +49,18 @@ Partial Class frmPreview
         Me.btnCancel.TabIndex = 2
         Me.btnCancel.Text = "Cancel"
         '
-        'rtPreview
+        'txtPreview
         '
-        Me.rtPreview.Anchor = (CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.txtPreview.Anchor = (CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles))
-        Me.rtPreview.Location = New System.Drawing.Point(0, 0)
-        Me.rtPreview.Multiline = True
-        Me.rtPreview.Name = "rtPreview"
-        Me.rtPreview.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.rtPreview.Size = New System.Drawing.Size(360, 168)
-        Me.rtPreview.TabIndex = 3
-        Me.rtPreview.Text = ""
+        Me.txtPreview.Location = New System.Drawing.Point(0, 0)
+        Me.txtPreview.Multiline = True
+        Me.txtPreview.Name = "txtPreview"
+        Me.txtPreview.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.txtPreview.Size = New System.Drawing.Size(360, 168)
+        Me.txtPreview.TabIndex = 3
+        Me.txtPreview.Text = ""
         '
         'frmPreview
         '
@@ -68,7 +68,7 @@ Partial Class frmPreview
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(360, 213)
-        Me.Controls.Add(Me.rtPreview)
+        Me.Controls.Add(Me.txtPreview)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnCopy)
         Me.MinimumSize = New System.Drawing.Size(368, 240)

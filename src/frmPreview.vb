@@ -14,10 +14,10 @@ Public Class frmPreview
     ''' </summary>
     Public Property SetText() As String
         Get
-            Return Me.rtPreview.Text
+            Return Me.txtPreview.Text
         End Get
         Set(ByVal Value As String)
-            Me.rtPreview.Text = Value
+            Me.txtPreview.Text = Value
         End Set
     End Property
 
@@ -32,7 +32,7 @@ Public Class frmPreview
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
         Try
             ' True keeps the script on the clipboard after this program exits.
-            Clipboard.SetDataObject(Me.rtPreview.Text, True)
+            Clipboard.SetDataObject(Me.txtPreview.Text, True)
             MessageBox.Show("This script was copyed to the clipbord", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

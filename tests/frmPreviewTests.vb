@@ -13,7 +13,7 @@ Public Class frmPreviewTests
         Dim dialog As New frmPreview
         Dim shown As String = Nothing, readBack As String = Nothing
         ShowWithScript(dialog, Sub()
-                                   Dim box As Control = dialog.Controls("rtPreview")
+                                   Dim box As Control = dialog.Controls("txtPreview")
                                    shown = box.Text
                                    box.Text &= vbCrLf & "GO"
                                    readBack = dialog.SetText
